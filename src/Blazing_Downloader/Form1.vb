@@ -1,0 +1,152 @@
+Imports System.Threading
+Imports System.ComponentModel
+Imports Microsoft.Win32
+Imports Shell32
+
+Imports SHDocVw
+Imports System.Drawing.Bitmap
+Imports System.Drawing.EncoderParameter
+Imports System.Drawing.EncoderParameters
+
+
+Namespace Blazing_Downloader
+<Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' The container owns the non-visual components the designer registers with it and disposes
+    ''' them together with the form.
+    ''' </summary>
+    Private _components As System.ComponentModel.IContainer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnDownload As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents hiddenbox As System.Windows.Forms.TextBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents txtTime As System.Windows.Forms.TextBox
+    Friend WithEvents paidbox As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents StartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RegisterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents currentIEBox As System.Windows.Forms.TextBox
+    Friend WithEvents downloadactiveBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents utubeButton As System.Windows.Forms.Button
+    Friend WithEvents Web1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents flvBox As System.Windows.Forms.TextBox
+    Friend WithEvents mpfourBox As System.Windows.Forms.TextBox
+    Friend WithEvents utubeTimer As System.Windows.Forms.Timer
+    Friend WithEvents txtutube As System.Windows.Forms.TextBox
+    Friend WithEvents localregval As System.Windows.Forms.TextBox
+    Friend WithEvents usedBox As System.Windows.Forms.CheckBox
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents AddButton As System.Windows.Forms.Button
+    Friend WithEvents batchButton As System.Windows.Forms.Button
+    Friend WithEvents removeButton As System.Windows.Forms.Button
+    Friend WithEvents batchTimer As System.Windows.Forms.Timer
+    Friend WithEvents txtBatch As System.Windows.Forms.TextBox
+    Friend WithEvents existsBox As System.Windows.Forms.TextBox
+    Friend WithEvents firstdate As System.Windows.Forms.TextBox
+    Friend WithEvents downloadButton As System.Windows.Forms.Button
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents txtFileName As System.Windows.Forms.TextBox
+    Friend WithEvents hidbox As System.Windows.Forms.TextBox
+    Friend WithEvents killTimer As System.Windows.Forms.Timer
+    Friend WithEvents killtxttime As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents lnkListBox As System.Windows.Forms.ListBox
+    Friend WithEvents kilobitesListBox As System.Windows.Forms.ListBox
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents voiceBox As System.Windows.Forms.TextBox
+    Friend WithEvents bitesredTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents bytsListBox As System.Windows.Forms.ListBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents redownloadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents browkenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents daleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents flelinkTextbox As System.Windows.Forms.TextBox
+    Friend WithEvents fleloctnListBox As System.Windows.Forms.ListBox
+    Friend WithEvents srtTimeListBox As System.Windows.Forms.ListBox
+    Friend WithEvents fnshTimeListBox As System.Windows.Forms.ListBox
+    Friend WithEvents DetectIEtimer As System.Windows.Forms.Timer
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents ipaddrssTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents WebDateBrowser As System.Windows.Forms.WebBrowser
+    Friend WithEvents datusedTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents dattdyTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ToToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowHistoryMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResumeBrokenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResumeBrokenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    ''' <summary>
+    ''' This is a subkey path without a hive, so each caller decides whether it is opened under the
+    ''' local machine or the current user.
+    ''' </summary>
+    Public Const BaseKey As String = "SOFTWARE\Microsoft\Internet Explorer\Extensions"
+    Private _ieStatusText As String
+    Private _retryCount As Integer
+    Private _currentUrl As String
+    Private _fileOffset As Long
+    ''' <summary>
+    ''' Field initializers run before InitializeComponent, so this COM object is created while the
+    ''' controls are still Nothing. If the SHDocVw class cannot be created, construction of the form
+    ''' fails.
+    ''' </summary>
+    Private _shellWindows As SHDocVw.ShellWindows = New SHDocVw.ShellWindowsClass()
+    ''' <summary>
+    ''' This stays Nothing until a browser instance is assigned, so any access to it has to tolerate
+    ''' the unset state.
+    ''' </summary>
+    Private _internetExplorer As SHDocVw.InternetExplorer
+
+    ''' <summary>
+    ''' Ansi marshalling converts both strings to the system code page before the call.
+    ''' </summary>
+    Private Declare Ansi Function FindWindowA Lib "user32" (ByRef lpClassName As String, ByRef lpWindowName As String) As Long
+
+    ''' <summary>
+    ''' InitializeComponent must run before any control field is used, because every WithEvents
+    ''' control is Nothing until it has been created and wired to its handlers.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Finally makes sure the base form releases its handle and controls even if disposing the
+    ''' container throws.
+    ''' </summary>
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' _components stays Nothing until the designer adds a component that needs a
+            ' container, so the check keeps a form without one from throwing here.
+            If disposing AndAlso _components IsNot Nothing Then
+                _components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+End Class
+End Namespace
