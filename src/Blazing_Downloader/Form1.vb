@@ -148,5 +148,54 @@ Partial Public Class Form1
             MyBase.Dispose(disposing)
         End Try
     End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        AboutBox1.ShowDialog()
+    End Sub
+
+    Private Sub HelpToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem1.Click
+        HelpForm.Show()
+    End Sub
+
+    ''' <summary>
+    ''' Each history list is one multi-string value under the key where zEula keeps AcceptEula.
+    ''' </summary>
+    Private Sub savelist(ByVal name As String, ByVal list As ListBox)
+        Dim items(list.Items.Count - 1) As String
+        list.Items.CopyTo(items, 0)
+        Dim regkey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\blazingdownloader\")
+        regkey.SetValue(name, items, RegistryValueKind.MultiString)
+        regkey.Close()
+    End Sub
+
+    Public Sub savedownloadlinks()
+        savelist("DownloadLinks", lnkListBox)
+    End Sub
+
+    Public Sub savelistviewstrttime()
+        savelist("StartTimes", srtTimeListBox)
+    End Sub
+
+    Public Sub savefinishtime()
+        savelist("FinishTimes", fnshTimeListBox)
+    End Sub
+
+    Public Sub savelistviewkbs()
+        savelist("KilobytesPerSecond", kilobitesListBox)
+    End Sub
+
+    Public Sub savelistviewdrvlocs()
+        savelist("FileLocations", fleloctnListBox)
+    End Sub
+
+    ''' <summary>
+    ''' One history row a download: the link, then its start, finish, speed and file location.
+    ''' </summary>
+    Public Sub lodelstviewcntrl()
+        hstory.DownloadList.Items.Clear()
+        For i As Integer = 0 To lnkListBox.Items.Count - 1
+            hstory.DownloadList.Items.Add(lnkListBox.Items(i)).SubItems.AddRange(New String() {srtTimeListBox.Items(i), fnshTimeListBox.Items(i), kilobitesListBox.Items(i), fleloctnListBox.Items(i)})
+        Next
+    End Sub
 End Class
 End Namespace

@@ -36,9 +36,9 @@ Partial Public Class hstory
             Exit Sub
 
         Else
-            MainForm.txtURL.Text = url.ToString
+            MainForm.flelinkTextbox.Text = url.ToString
             Application.DoEvents()
-            MainForm.btnDL.PerformClick()
+            MainForm.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
 
         End If
@@ -64,9 +64,9 @@ Partial Public Class hstory
         Else
             ' These are the same steps as a redownload: the link is checked by starting a new
             ' download of it.
-            MainForm.txtURL.Text = url.ToString
+            MainForm.flelinkTextbox.Text = url.ToString
             Application.DoEvents()
-            MainForm.btnDL.PerformClick()
+            MainForm.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
 
         End If
@@ -93,11 +93,11 @@ Partial Public Class hstory
         DownloadList.SelectedItems(0).Remove()
         ' Each MainForm list is trimmed at the same index, so every list must hold the same
         ' entries in the same order as DownloadList.
-        MainForm.FinishedLView.Items.RemoveAt(selectedrr)
-        MainForm.FinishedTimeLView.Items.RemoveAt(selectedrr)
-        MainForm.TimeFinished.Items.RemoveAt(selectedrr)
-        MainForm.ListView1.Items.RemoveAt(selectedrr)
-        MainForm.FileLView.Items.RemoveAt(selectedrr)
+        MainForm.lnkListBox.Items.RemoveAt(selectedrr)
+        MainForm.srtTimeListBox.Items.RemoveAt(selectedrr)
+        MainForm.fnshTimeListBox.Items.RemoveAt(selectedrr)
+        MainForm.kilobitesListBox.Items.RemoveAt(selectedrr)
+        MainForm.fleloctnListBox.Items.RemoveAt(selectedrr)
         Application.DoEvents()
         ' Saved only after all five lists are trimmed, so the stored lists keep equal lengths.
         MainForm.savedownloadlinks()
