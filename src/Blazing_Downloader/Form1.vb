@@ -157,6 +157,70 @@ Partial Public Class Form1
         HelpForm.Show()
     End Sub
 
+    Private Sub ShowHistoryMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowHistoryMenuItem.Click
+        hstory.Show()
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim regkey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\blazingdownloader\")
+        lnkListBox.Items.AddRange(regkey.GetValue("DownloadLinks", New String() {}))
+        srtTimeListBox.Items.AddRange(regkey.GetValue("StartTimes", New String() {}))
+        fnshTimeListBox.Items.AddRange(regkey.GetValue("FinishTimes", New String() {}))
+        kilobitesListBox.Items.AddRange(regkey.GetValue("KilobytesPerSecond", New String() {}))
+        fleloctnListBox.Items.AddRange(regkey.GetValue("FileLocations", New String() {}))
+        regkey.Close()
+    End Sub
+
+    Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
+        _currentUrl = flelinkTextbox.Text
+        SaveFileDialog1.FileName = System.IO.Path.GetFileName(_currentUrl)
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        ' A second download may start only when this one has completed.
+        btnDownload.Enabled = False
+        ProgressBar1.Value = 0
+        BackgroundWorker1.RunWorkerAsync(SaveFileDialog1.FileName)
+    End Sub
+
+    Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles BackgroundWorker1.DoWork
+        Dim started As Date = Now
+        Dim total As Long = 0
+        Using response As Net.WebResponse = Net.WebRequest.Create(_currentUrl).GetResponse(), input As System.IO.Stream = response.GetResponseStream(), output As System.IO.Stream = System.IO.File.Create(e.Argument)
+            Dim buffer(8191) As Byte
+            Dim count As Integer = input.Read(buffer, 0, buffer.Length)
+            Do While count > 0
+                output.Write(buffer, 0, count)
+                total += count
+                If response.ContentLength > 0 Then BackgroundWorker1.ReportProgress(CInt(total * 100 \ response.ContentLength))
+                count = input.Read(buffer, 0, buffer.Length)
+            Loop
+        End Using
+        e.Result = New Object() {started, Now, total, e.Argument}
+    End Sub
+
+    Private Sub BackgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As ProgressChangedEventArgs) Handles BackgroundWorker1.ProgressChanged
+        ProgressBar1.Value = e.ProgressPercentage
+    End Sub
+
+    Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        btnDownload.Enabled = True
+        If e.Error IsNot Nothing Then
+            MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Dim started As Date = e.Result(0)
+        Dim finished As Date = e.Result(1)
+        lnkListBox.Items.Add(_currentUrl)
+        srtTimeListBox.Items.Add(started.ToString)
+        fnshTimeListBox.Items.Add(finished.ToString)
+        kilobitesListBox.Items.Add(Format(e.Result(2) / 1024 / Math.Max((finished - started).TotalSeconds, 0.001), "0.00"))
+        fleloctnListBox.Items.Add(e.Result(3))
+        savedownloadlinks()
+        savelistviewstrttime()
+        savefinishtime()
+        savelistviewkbs()
+        savelistviewdrvlocs()
+    End Sub
+
     ''' <summary>
     ''' Each history list is one multi-string value under the key where zEula keeps AcceptEula.
     ''' </summary>

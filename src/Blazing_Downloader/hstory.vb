@@ -113,7 +113,7 @@ Partial Public Class hstory
 
     End Sub
 
-    Private Sub history_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub history_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         MainForm.lodelstviewcntrl()
     End Sub
 
