@@ -46,7 +46,7 @@ Public Class HistoryTests
         Answerer.SavePath = IO.Path.Combine(Folder, name)
         main.flelinkTextbox.Text = link
         main.btnDownload.PerformClick()
-        Assert.True(Answerer.WaitFor(Function() main.btnDownload.Enabled))
+        Assert.True(Ui.WaitFor(Function() main.btnDownload.Enabled))
         Return Answerer.SavePath
     End Function
 
@@ -132,7 +132,7 @@ Public Class HistoryTests
         Answerer.SavePath = IO.Path.Combine(Folder, "again.bin")
         history.RedownloadMenuItem.PerformClick()
         Dim main As Form1 = AppForms.MainForm
-        Assert.True(Answerer.WaitFor(Function() main.lnkListBox.Items.Count = 2))
+        Assert.True(Ui.WaitFor(Function() main.lnkListBox.Items.Count = 2))
         Assert.Equal(Files("/two.bin"), IO.File.ReadAllBytes(Answerer.SavePath))
         history.Close()
     End Sub

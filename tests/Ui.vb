@@ -21,16 +21,6 @@ Friend NotInheritable Class DialogAnswerer
         Next
     End Sub
 
-    ''' <summary>Pumps the message loop until done() holds, for ten seconds at most.</summary>
-    Friend Function WaitFor(ByVal done As Func(Of Boolean)) As Boolean
-        Dim deadline As Date = Now.AddSeconds(10)
-        Do Until done() OrElse Now > deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-        Return done()
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
         Ticker.Dispose()
     End Sub
@@ -44,6 +34,16 @@ Friend Module Ui
         Registry.CurrentUser.DeleteSubKeyTree(AppKey, False)
         Call New zEula().saveinfo()
     End Sub
+
+    ''' <summary>Pumps the message loop until done() holds, for ten seconds at most.</summary>
+    Friend Function WaitFor(ByVal done As Func(Of Boolean)) As Boolean
+        Dim deadline As Date = Now.AddSeconds(10)
+        Do Until done() OrElse Now > deadline
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return done()
+    End Function
 
     ''' <summary>A new main window, loaded and shown as the program starts it.</summary>
     Friend Function StartMainForm() As Form1

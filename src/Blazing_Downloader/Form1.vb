@@ -162,6 +162,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        If Registry.GetValue("HKEY_CURRENT_USER\Software\blazingdownloader", "AcceptEula", "") <> "TRUE" Then
+            zEula.ShowDialog()
+            ' zEula ends by hiding itself, after which Mono leaves this window disabled.
+            Me.Enabled = True
+        End If
+        ' Closing the agreement without "I Accept" ends the program, as "I Decline" does.
+        If Registry.GetValue("HKEY_CURRENT_USER\Software\blazingdownloader", "AcceptEula", "") <> "TRUE" Then End
         Dim regkey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\blazingdownloader\")
         lnkListBox.Items.AddRange(regkey.GetValue("DownloadLinks", New String() {}))
         srtTimeListBox.Items.AddRange(regkey.GetValue("StartTimes", New String() {}))
@@ -169,6 +176,16 @@ Partial Public Class Form1
         kilobitesListBox.Items.AddRange(regkey.GetValue("KilobytesPerSecond", New String() {}))
         fleloctnListBox.Items.AddRange(regkey.GetValue("FileLocations", New String() {}))
         regkey.Close()
+        Dim sponsor As New Nag
+        sponsor.myCaller = Me
+        sponsor.Show()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+        ' "No" ends the program inside notefy; "Yes" closes it, and the countdown closes itself at 0.
+        notefy.ShowDialog()
+        remind.ShowDialog()
+        Me.Close()
     End Sub
 
     Private Sub btnDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDownload.Click
