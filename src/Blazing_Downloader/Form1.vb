@@ -166,9 +166,9 @@ Partial Public Class Form1
             zEula.ShowDialog()
             ' zEula ends by hiding itself, after which Mono leaves this window disabled.
             Me.Enabled = True
+            ' Closing the agreement without "I Accept" ends the program, as "I Decline" does.
+            If Registry.GetValue("HKEY_CURRENT_USER\Software\blazingdownloader", "AcceptEula", "") <> "TRUE" Then End
         End If
-        ' Closing the agreement without "I Accept" ends the program, as "I Decline" does.
-        If Registry.GetValue("HKEY_CURRENT_USER\Software\blazingdownloader", "AcceptEula", "") <> "TRUE" Then End
         Dim regkey As RegistryKey = Registry.CurrentUser.CreateSubKey("Software\blazingdownloader\")
         lnkListBox.Items.AddRange(regkey.GetValue("DownloadLinks", New String() {}))
         srtTimeListBox.Items.AddRange(regkey.GetValue("StartTimes", New String() {}))
