@@ -31,17 +31,20 @@ Public Class StartAndExitTests
     End Sub
 
     <Fact>
-    Public Sub RunAfterWindowsStartCreatesAMissingRunKeyAndSaysSo()
+    Public Sub RunAfterWindowsStartWritesTheStartupEntryAndSaysSo()
         Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
         Registry.CurrentUser.DeleteSubKeyTree(RunKey, False)
         Using answerer As New DialogAnswerer, prompt As New notefy
             prompt.Show()
             prompt.NeverShowCheckBox.Checked = True
-            Assert.NotNull(Registry.CurrentUser.OpenSubKey(RunKey))
+            Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey(RunKey).GetValue("blazingdownloader"))
             Assert.Single(answerer.Shown)
+            Registry.CurrentUser.DeleteSubKeyTree(RunKey)
+            Registry.CurrentUser.CreateSubKey(RunKey).Close()
             prompt.NeverShowCheckBox.Checked = False
             prompt.NeverShowCheckBox.Checked = True
-            Assert.Single(answerer.Shown)
+            Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey(RunKey).GetValue("blazingdownloader"))
+            Assert.Equal(2, answerer.Shown.Count)
         End Using
     End Sub
 

@@ -7,13 +7,13 @@ Public Class notefy
         If NeverShowCheckBox.CheckState = CheckState.Checked Then
             Dim RK As RegistryKey
             RK = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run\", True)
-            ' Only a missing Run key is created and the message shown; an existing key is opened
-            ' and nothing more happens.
+            ' A missing Run key is created; either way the program's startup entry is written to it.
             If RK Is Nothing Then
                 RK = Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run\")
-                RK.Close()
-                MsgBox("Blazing download will start with windows by himself", MsgBoxStyle.Information)
             End If
+            RK.SetValue("blazingdownloader", Application.ExecutablePath)
+            RK.Close()
+            MsgBox("Blazing download will start with windows by himself", MsgBoxStyle.Information)
 
         End If
     End Sub
