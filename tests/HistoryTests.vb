@@ -131,7 +131,7 @@ Public Class HistoryTests
         history.DownloadList.Items(0).Selected = True
         Answerer.SavePath = IO.Path.Combine(Folder, "again.bin")
         history.RedownloadMenuItem.PerformClick()
-        Dim main As Form1 = AppForms.MainForm
+        Dim main As Form1 = My.Forms.Form1
         Assert.True(Ui.WaitFor(Function() main.lnkListBox.Items.Count = 2))
         Assert.Equal(Files("/two.bin"), IO.File.ReadAllBytes(Answerer.SavePath))
         history.Close()

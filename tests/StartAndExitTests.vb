@@ -14,7 +14,7 @@ Public Class StartAndExitTests
 
     <Fact>
     Public Sub SponsorWindowComesAndGoesOnItsCycleUntilPaid()
-        Dim main As Form1 = AppForms.MainForm
+        Dim main As Form1 = My.Forms.Form1
         Dim sponsor As New Nag With {.myCaller = main}
         sponsor.Show()
         sponsor.TimeTextBox.Text = "2"

@@ -47,8 +47,8 @@ Friend Module Ui
 
     ''' <summary>A new main window, loaded and shown as the program starts it.</summary>
     Friend Function StartMainForm() As Form1
-        AppForms.MainForm.Dispose()
-        AppForms.MainForm.Show()
-        Return AppForms.MainForm
+        My.Forms.Form1.Dispose()
+        My.Forms.Form1.Show()
+        Return My.Forms.Form1
     End Function
 End Module

@@ -17,7 +17,7 @@ Public Class Nag
         Dim i As Integer = CInt(s)
 
         ' Nothing here restarts the timer once it is stopped.
-        If i >= 1 And Licensing.AppHost.AppForms.MainForm.paidbox.CheckState = CheckState.Checked Then
+        If i >= 1 And My.Forms.Form1.paidbox.CheckState = CheckState.Checked Then
             TickTimer.Stop()
             TickTimer.Enabled = False
             Me.Hide()

@@ -36,9 +36,9 @@ Partial Public Class hstory
             Exit Sub
 
         Else
-            MainForm.flelinkTextbox.Text = url.ToString
+            My.Forms.Form1.flelinkTextbox.Text = url.ToString
             Application.DoEvents()
-            MainForm.btnDownload.PerformClick()
+            My.Forms.Form1.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
 
         End If
@@ -64,9 +64,9 @@ Partial Public Class hstory
         Else
             ' These are the same steps as a redownload: the link is checked by starting a new
             ' download of it.
-            MainForm.flelinkTextbox.Text = url.ToString
+            My.Forms.Form1.flelinkTextbox.Text = url.ToString
             Application.DoEvents()
-            MainForm.btnDownload.PerformClick()
+            My.Forms.Form1.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
 
         End If
@@ -91,30 +91,30 @@ Partial Public Class hstory
             Exit Sub
         End If
         DownloadList.SelectedItems(0).Remove()
-        ' Each MainForm list is trimmed at the same index, so every list must hold the same
+        ' Each Form1 list is trimmed at the same index, so every list must hold the same
         ' entries in the same order as DownloadList.
-        MainForm.lnkListBox.Items.RemoveAt(selectedrr)
-        MainForm.srtTimeListBox.Items.RemoveAt(selectedrr)
-        MainForm.fnshTimeListBox.Items.RemoveAt(selectedrr)
-        MainForm.kilobitesListBox.Items.RemoveAt(selectedrr)
-        MainForm.fleloctnListBox.Items.RemoveAt(selectedrr)
+        My.Forms.Form1.lnkListBox.Items.RemoveAt(selectedrr)
+        My.Forms.Form1.srtTimeListBox.Items.RemoveAt(selectedrr)
+        My.Forms.Form1.fnshTimeListBox.Items.RemoveAt(selectedrr)
+        My.Forms.Form1.kilobitesListBox.Items.RemoveAt(selectedrr)
+        My.Forms.Form1.fleloctnListBox.Items.RemoveAt(selectedrr)
         Application.DoEvents()
         ' Saved only after all five lists are trimmed, so the stored lists keep equal lengths.
-        MainForm.savedownloadlinks()
+        My.Forms.Form1.savedownloadlinks()
         Application.DoEvents()
-        MainForm.savelistviewstrttime()
+        My.Forms.Form1.savelistviewstrttime()
         Application.DoEvents()
-        MainForm.savefinishtime()
+        My.Forms.Form1.savefinishtime()
         Application.DoEvents()
-        MainForm.savelistviewkbs()
+        My.Forms.Form1.savelistviewkbs()
         Application.DoEvents()
-        MainForm.savelistviewdrvlocs()
+        My.Forms.Form1.savelistviewdrvlocs()
         Application.DoEvents()
 
     End Sub
 
     Private Sub history_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        MainForm.lodelstviewcntrl()
+        My.Forms.Form1.lodelstviewcntrl()
     End Sub
 
 End Class

@@ -4,7 +4,7 @@ Namespace My
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.Licensing.AppHost.AppForms.MainForm
+            Me.MainForm = Global.Blazing_Downloader.Form1
         End Sub
     End Class
 End Namespace
