@@ -12,9 +12,8 @@ Public Class Nag
     ''' The hidden text box serves as the tick counter, and each change drives the show and hide
     ''' cycle. At 900 ms per tick, the page is visible from tick 2 to 15 (about 11.7 s).
     ''' </summary>
-    Private Sub txtTime_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeTextBox.TextChanged
-        Dim s As String = TimeTextBox.Text
-        Dim i As Integer = CInt(s)
+    Private Sub TimeTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeTextBox.TextChanged
+        Dim i As Integer = CInt(TimeTextBox.Text)
 
         ' Nothing here restarts the timer once it is stopped.
         If i >= 1 And My.Forms.Form1.paidbox.CheckState = CheckState.Checked Then
@@ -49,19 +48,17 @@ Public Class Nag
 
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TickTimer.Tick
-        Dim s As String = TimeTextBox.Text
+    Private Sub TickTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TickTimer.Tick
         ' CInt throws if the text is not numeric.
-        Dim i As Integer = CInt(s)
-        Dim INTB As Integer = i + 1
-        TimeTextBox.Text = INTB
+        Dim i As Integer = CInt(TimeTextBox.Text)
+        TimeTextBox.Text = i + 1
 
 
 
     End Sub
 
 
-    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles Browser.DocumentCompleted
+    Private Sub Browser_DocumentCompleted(ByVal sender As System.Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles Browser.DocumentCompleted
 
     End Sub
 End Class

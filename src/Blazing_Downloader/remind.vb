@@ -3,14 +3,9 @@ Public Class remind
 
     Private Sub SecondsTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondsTextBox.TextChanged
 
-        Dim textValue As String = SecondsTextBox.Text
-        Dim numValue As Integer
-        numValue = CInt(textValue)
-
         ' Zero closes the reminder; counting down from 59 with one-second ticks, that takes about
         ' 59 seconds.
-        If (Not (numValue = 0)) Then
-        Else
+        If CInt(SecondsTextBox.Text) = 0 Then
             Me.Close()
         End If
 
@@ -21,11 +16,7 @@ Public Class remind
     End Sub
 
     Private Sub CountdownTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CountdownTimer.Tick
-        Dim textValue As String = SecondsTextBox.Text
-
-        Dim numValue As Integer
-        numValue = CInt(textValue) - 1
-        SecondsTextBox.Text = CStr(numValue)
+        SecondsTextBox.Text = CStr(CInt(SecondsTextBox.Text) - 1)
 
     End Sub
 
