@@ -16,7 +16,7 @@ Partial Public Class hstory
 
     End Sub
 
-    Private Sub RedownloadB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedownloadMenuItem.Click
+    Private Sub RedownloadMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RedownloadMenuItem.Click
         Dim rslt As Windows.Forms.DialogResult
         ' SelectedItems(0) throws when nothing is selected.
         If DownloadList.SelectedItems.Count = 0 Then
@@ -30,13 +30,13 @@ Partial Public Class hstory
             MsgBox("Select a link then try it")
             Exit Sub
         End If
-        rslt = MessageBox.Show("Do you want to Redownld " + url.ToString, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        rslt = MessageBox.Show("Do you want to Redownld " + url, Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If rslt = Windows.Forms.DialogResult.No Then
             Exit Sub
 
         Else
-            My.Forms.Form1.flelinkTextbox.Text = url.ToString
+            My.Forms.Form1.flelinkTextbox.Text = url
             Application.DoEvents()
             My.Forms.Form1.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
@@ -45,7 +45,7 @@ Partial Public Class hstory
     End Sub
 
     'BROKEN
-    Private Sub CheckLinkB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrokenMenuItem.Click
+    Private Sub BrokenMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrokenMenuItem.Click
         Dim rslt As Windows.Forms.DialogResult
         If DownloadList.SelectedItems.Count = 0 Then
             MsgBox("Select a link then try it")
@@ -56,7 +56,7 @@ Partial Public Class hstory
             MsgBox("Select a link then try it")
             Exit Sub
         End If
-        rslt = MessageBox.Show("Do you want to see if " + url.ToString + " link works", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        rslt = MessageBox.Show("Do you want to see if " + url + " link works", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
         If rslt = Windows.Forms.DialogResult.No Then
             Exit Sub
@@ -64,7 +64,7 @@ Partial Public Class hstory
         Else
             ' These are the same steps as a redownload: the link is checked by starting a new
             ' download of it.
-            My.Forms.Form1.flelinkTextbox.Text = url.ToString
+            My.Forms.Form1.flelinkTextbox.Text = url
             Application.DoEvents()
             My.Forms.Form1.btnDownload.PerformClick()
             Me.WindowState = FormWindowState.Minimized
@@ -72,7 +72,7 @@ Partial Public Class hstory
         End If
     End Sub
 
-    Private Sub DELETinGB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
+    Private Sub DeleteMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteMenuItem.Click
         Dim rslt As Windows.Forms.DialogResult
         If DownloadList.SelectedItems.Count = 0 Then
             MsgBox("Select a link then try it")
@@ -86,7 +86,7 @@ Partial Public Class hstory
             MsgBox("Select a link then try it")
             Exit Sub
         End If
-        rslt = MessageBox.Show("Are You sure you want to Remove " + url.ToString + " From history", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        rslt = MessageBox.Show("Are You sure you want to Remove " + url + " From history", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If rslt = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
