@@ -5,8 +5,8 @@ Imports Shell32
 
 Imports SHDocVw
 Imports System.Drawing.Bitmap
-Imports System.Drawing.EncoderParameter
-Imports System.Drawing.EncoderParameters
+Imports System.Drawing.Imaging.EncoderParameter
+Imports System.Drawing.Imaging.EncoderParameters
 
 
 Namespace Blazing_Downloader
